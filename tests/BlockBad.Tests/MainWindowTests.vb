@@ -1,0 +1,116 @@
+Imports System.Threading
+Imports Block_Bad
+
+' Drives Block Bad's own forms, as My.Forms makes them, on the display, the Windows folder and the
+' stand-ins that tests/run.sh sets up (stubs/env.sh), with a scratch HOME for the saved settings.
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private ReadOnly etc As String = Path.Combine(Environment.GetEnvironmentVariable("BB_WINDOWS"), "system32", "drivers", "etc")
+    Private ReadOnly served As String = Environment.GetEnvironmentVariable("BB_FILES")
+    Private ReadOnly statuses As New List(Of String)
+    Private ReadOnly main As frmMain
+
+    Public Sub New()
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        main = Global.Block_Bad.My.MyProject.Forms.frmMain
+        AddHandler main.lblST.TextChanged, Sub() statuses.Add(main.lblST.Text)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Global.Block_Bad.My.MyProject.Forms.frmAbout.Dispose()
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub StartShowsTheSavedHostsFileVersions()
+        SaveSetting("WelteNix Bad Block", "HostsVer", "Local", "3")
+        SaveSetting("WelteNix Bad Block", "HostsVer", "Online", "4")
+        main.Show()
+        Assert.Equal("Local Hosts File Version : 3", main.lblLv.Text)
+        Assert.Equal("Online Hosts File Version : 4", main.lblOv.Text)
+        Assert.Equal("Ready...", main.lblST.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BlockThisSiteAddsEachSiteToTheUserSitesAndHosts()
+        main.Show()
+        For Each site As String In {"first.example", "second.example"}
+            main.txtSite.Text = site
+            main.cmdBlockThis.PerformClick()
+        Next
+        Assert.Contains("Site Blocked !", statuses)
+        Dim sites() As String = File.ReadAllLines(Path.Combine(etc, "BB.UserSites.txt"))
+        Dim hosts() As String = File.ReadAllLines(Path.Combine(etc, "hosts"))
+        For Each site As String In {"first.example", "second.example"}
+            Assert.Contains(site, sites)
+            Assert.Contains("127.0.0.1  " & site, hosts)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub BlockBadReplacesHostsWithTheServedListAndTheBlockedSites()
+        SaveSetting("WelteNix Bad Block", "HostsVer", "Local", "0")
+        File.WriteAllText(Path.Combine(served, "BB.Ov.txt"), "5")
+        File.WriteAllText(Path.Combine(served, "BB.HostsFile.zip"), "127.0.0.1  ads.example" & vbNewLine)
+        File.WriteAllText(Path.Combine(etc, "BB.UserSites.txt"), "kept.example" & vbNewLine)
+        main.Show()
+        main.cmdBB.PerformClick()
+        WaitUntil(Function() statuses.Contains("All Done..."))
+
+        Dim hosts() As String = File.ReadAllLines(Path.Combine(etc, "hosts"))
+        Assert.Equal("127.0.0.1  ads.example", hosts(0))
+        Assert.Contains("127.0.0.1  kept.example", hosts)
+        Assert.All(hosts, Sub(line) Assert.True(line = "" OrElse line.StartsWith("127.0.0.1  "), line))
+        Assert.Equal("Local Hosts File Version : 5", main.lblLv.Text)
+        Assert.Equal("Online Hosts File Version : 5", main.lblOv.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BlockBadLeavesHostsAloneWhenTheOnlineVersionIsNotNewer()
+        SaveSetting("WelteNix Bad Block", "HostsVer", "Local", "5")
+        File.WriteAllText(Path.Combine(served, "BB.Ov.txt"), "5")
+        File.WriteAllText(Path.Combine(served, "BB.HostsFile.zip"), "127.0.0.1  not-served.example" & vbNewLine)
+        Dim before As String = File.ReadAllText(Path.Combine(etc, "hosts"))
+        main.Show()
+        main.cmdBB.PerformClick()
+        WaitUntil(Function() statuses.Contains("You Don't Need To Update.!"))
+        Assert.Equal(before, File.ReadAllText(Path.Combine(etc, "hosts")))
+        Assert.Equal("Ready...", main.lblST.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ReportSendsTheSiteToTheReportsMailbox()
+        main.Show()
+        main.txtSite.Text = "reported.example"
+        main.cmdReport.PerformClick()
+        Assert.Contains("Report Sent , Thank You !", statuses)
+        Assert.Matches("mail: reports@reports\.example\nsubject:  Reported Site .*\nbody: reported\.example  \|  ", Mailbox("body: reported.example"))
+    End Sub
+
+    <Fact>
+    Public Sub AboutSendsTheContactMessage()
+        main.Show()
+        main.cmdAbout.PerformClick()
+        Dim about As frmAbout = Global.Block_Bad.My.MyProject.Forms.frmAbout
+        Assert.True(about.Visible)
+        about.txtMSG.Text = "Name : Tester" & vbCrLf & "Message : hello & bye"
+        about.btnSendMail.PerformClick()
+        Assert.Equal("Send Email Now !", about.btnSendMail.Text)
+        Assert.Matches("mail: contact@sampletools\.example\nsubject:  Contact Message : .*\nbody: Name : Tester\r\nMessage : hello & bye  \|  ", Mailbox("hello & bye"))
+    End Sub
+
+    Private Sub WaitUntil(ByVal condition As Func(Of Boolean))
+        Dim deadline As Date = Now.AddSeconds(30)
+        Do Until condition() OrElse Now > deadline
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Private Function Mailbox(ByVal expected As String) As String
+        Dim mailboxFile As String = Environment.GetEnvironmentVariable("BB_MAILBOX")
+        WaitUntil(Function() File.Exists(mailboxFile) AndAlso File.ReadAllText(mailboxFile).Contains(expected))
+        Return File.ReadAllText(mailboxFile)
+    End Function
+End Class
