@@ -18,9 +18,10 @@ export MONO_PATH=$PWD/stubs/MonoWebKit/bin/Debug/net48 http_proxy=http://127.0.0
 mono stubs/UpdateServer/bin/Debug/net48/UpdateServer.exe "$BB_PORT" "$BB_FILES" "$BB_MAILBOX" &
 BB_PIDS=$!
 if [ -z "$DISPLAY" ]; then
-  Xvfb :97 -nolisten tcp >/dev/null 2>&1 &
+  Xvfb -displayfd 1 -nolisten tcp > "$BB_VAR/display" 2>/dev/null &
   BB_PIDS="$BB_PIDS $!"
-  export DISPLAY=:97
+  until [ -s "$BB_VAR/display" ] || ! kill -0 $! 2>/dev/null; do sleep 0.2; done
+  export DISPLAY=:$(cat "$BB_VAR/display")
 fi
 trap 'kill $BB_PIDS 2>/dev/null' EXIT
 sleep 2

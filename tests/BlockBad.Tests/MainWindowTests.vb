@@ -18,8 +18,8 @@ Public Class MainWindowTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Global.Block_Bad.My.MyProject.Forms.frmAbout.Dispose()
-        main.Dispose()
+        Global.Block_Bad.My.MyProject.Forms.frmAbout = Nothing
+        Global.Block_Bad.My.MyProject.Forms.frmMain = Nothing
     End Sub
 
     <Fact>
@@ -50,13 +50,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub BlockBadReplacesHostsWithTheServedListAndTheBlockedSites()
-        SaveSetting("WelteNix Bad Block", "HostsVer", "Local", "0")
-        File.WriteAllText(Path.Combine(served, "BB.Ov.txt"), "5")
-        File.WriteAllText(Path.Combine(served, "BB.HostsFile.zip"), "127.0.0.1  ads.example" & vbNewLine)
         File.WriteAllText(Path.Combine(etc, "BB.UserSites.txt"), "kept.example" & vbNewLine)
-        main.Show()
-        main.cmdBB.PerformClick()
-        WaitUntil(Function() statuses.Contains("All Done..."))
+        PressBlockBad("0", "5", "127.0.0.1  ads.example", "All Done...")
 
         Dim hosts() As String = File.ReadAllLines(Path.Combine(etc, "hosts"))
         Assert.Equal("127.0.0.1  ads.example", hosts(0))
@@ -68,13 +63,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub BlockBadLeavesHostsAloneWhenTheOnlineVersionIsNotNewer()
-        SaveSetting("WelteNix Bad Block", "HostsVer", "Local", "5")
-        File.WriteAllText(Path.Combine(served, "BB.Ov.txt"), "5")
-        File.WriteAllText(Path.Combine(served, "BB.HostsFile.zip"), "127.0.0.1  not-served.example" & vbNewLine)
         Dim before As String = File.ReadAllText(Path.Combine(etc, "hosts"))
-        main.Show()
-        main.cmdBB.PerformClick()
-        WaitUntil(Function() statuses.Contains("You Don't Need To Update.!"))
+        PressBlockBad("5", "5", "127.0.0.1  not-served.example", "You Don't Need To Update.!")
         Assert.Equal(before, File.ReadAllText(Path.Combine(etc, "hosts")))
         Assert.Equal("Ready...", main.lblST.Text)
     End Sub
@@ -98,6 +88,17 @@ Public Class MainWindowTests
         about.btnSendMail.PerformClick()
         Assert.Equal("Send Email Now !", about.btnSendMail.Text)
         Assert.Matches("mail: contact@sampletools\.example\nsubject:  Contact Message : .*\nbody: Name : Tester\r\nMessage : hello & bye  \|  ", Mailbox("hello & bye"))
+    End Sub
+
+    ' Saves the local hosts-file version, serves the online one and its list, then presses "Block Bad"
+    ' and waits for the status that ends the job.
+    Private Sub PressBlockBad(ByVal local As String, ByVal online As String, ByVal hostsList As String, ByVal status As String)
+        SaveSetting("WelteNix Bad Block", "HostsVer", "Local", local)
+        File.WriteAllText(Path.Combine(served, "BB.Ov.txt"), online)
+        File.WriteAllText(Path.Combine(served, "BB.HostsFile.zip"), hostsList & vbNewLine)
+        main.Show()
+        main.cmdBB.PerformClick()
+        WaitUntil(Function() statuses.Contains(status))
     End Sub
 
     Private Sub WaitUntil(ByVal condition As Func(Of Boolean))
