@@ -1,6 +1,3 @@
-Imports System.Threading
-Imports Block_Bad
-
 ' Drives Block Bad's own forms, as My.Forms makes them, on the display, the Windows folder and the
 ' stand-ins that tests/run.sh sets up (stubs/env.sh), with a scratch HOME for the saved settings.
 Public Class MainWindowTests
