@@ -2,6 +2,6 @@
 # Builds Block Bad and its stand-ins and starts it under Mono (see stubs/env.sh for what it sets up).
 set -e
 cd "$(dirname "$0")"
-for p in src stubs/UpdateServer stubs/MonoWebKit; do dotnet build -nologo -v q "$p"; done
+dotnet build -nologo -v q src
 . stubs/env.sh
 mono src/bin/Debug/net48/BlockBad.exe

@@ -1,10 +1,11 @@
-# Sourced by start.sh and tests/run.sh, from the project's root, after the build. Lays out what
-# Block Bad needs under Mono, outside the tracked files, in $BB_VAR (default ./var):
+# Sourced by start.sh and tests/run.sh, from the project's root. Builds the stand-ins and lays out
+# what Block Bad needs under Mono, outside the tracked files, in $BB_VAR (default ./var):
 #  - a Windows folder, $BB_VAR/windows, with system32/drivers/etc and a plain hosts file if it is
 #    missing; Mono's file registry ($BB_VAR/registry) gives it as SystemRoot;
 #  - the update-server stand-in on 127.0.0.1:$BB_PORT, serving $BB_FILES (default stubs/files)
 #    and writing mail to $BB_VAR/mailbox.txt, as http_proxy; it stops when the shell exits;
 #  - the browser-engine stand-in (mono-webkit), and Xvfb when DISPLAY is not set.
+for p in stubs/UpdateServer stubs/MonoWebKit; do dotnet build -nologo -v q "$p"; done
 BB_VAR=${BB_VAR:-$PWD/var}
 BB_PORT=${BB_PORT:-8642}
 export BB_WINDOWS=$BB_VAR/windows BB_FILES=${BB_FILES:-$PWD/stubs/files} BB_MAILBOX=$BB_VAR/mailbox.txt

@@ -3,7 +3,7 @@
 # stand-ins (stubs/env.sh), in a scratch folder: Windows folder, served files, mailbox and HOME.
 set -e
 cd "$(dirname "$0")/.."
-for p in tests/BlockBad.Tests stubs/UpdateServer stubs/MonoWebKit; do dotnet build -nologo -v q "$p"; done
+dotnet build -nologo -v q tests/BlockBad.Tests
 export BB_VAR=$(mktemp -d) DOTNET_CLI_HOME=$HOME NUGET_PACKAGES=${NUGET_PACKAGES:-$HOME/.nuget/packages}
 cp -r stubs/files "$BB_VAR/files" && mkdir "$BB_VAR/home"
 export BB_FILES=$BB_VAR/files
