@@ -1,7 +1,7 @@
 Public Class frmAbout
     ''' <summary>
     ''' Waits while still pumping window messages, so button text changes repaint and the form stays
-    ''' responsive. Other handlers, including another send click, can run during the wait.
+    ''' responsive. Other handlers can run during the wait.
     ''' </summary>
     Private Sub Delay(ByVal dblSecs As Double)
         Const OneSec As Double = 1.0# / (60.0# * 60.0# * 24.0#)
@@ -17,6 +17,7 @@ Public Class frmAbout
     End Sub
 
     Private Sub btnSendMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendMail.Click
+        btnSendMail.Enabled = False
         If My.Computer.Network.IsAvailable Then
             ' The message text, the Windows user name and the full OS name all go in this one
             ' query string, separated by " | ".
@@ -31,6 +32,7 @@ Public Class frmAbout
             Delay(3)
             btnSendMail.Text = "Send Email Now !"
         End If
+        btnSendMail.Enabled = True
     End Sub
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked

@@ -14,6 +14,7 @@ Public Class frmMain
         Loop
     End Sub
     Private Sub cmdBB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBB.Click
+        If BackgroundWorker1.IsBusy OrElse BackgroundWorker2.IsBusy Then Exit Sub
         If My.Computer.Network.IsAvailable = True Then
 
             lblST.Text = "Getting Online Version..."
@@ -34,6 +35,11 @@ Public Class frmMain
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            lblST.Text = "Downloading Failed !"
+            lblST.ForeColor = Color.Red
+            Exit Sub
+        End If
         SaveSetting("WelteNix Bad Block", "HostsVer", "Online", Ov)
         SaveSetting("WelteNix Bad Block", "HostsVer", "Local", Ov)
         lblLv.ForeColor = Color.Black
@@ -49,15 +55,15 @@ Public Class frmMain
 
         Dim ReadMyFile As New StreamReader(WinDir + "\system32\drivers\etc\BB.UserSites.txt")
 
+        Xx = ""
         While ReadMyFile.Peek <> -1
             Xx = Xx & vbNewLine & "127.0.0.1" & "  " & ReadMyFile.ReadLine() & vbNewLine
         End While
+        ReadMyFile.Close()
 
         FileOpen(5, WinDir + "\system32\drivers\etc\hosts", OpenMode.Append)
         Print(5, Xx)
         FileClose(5)
-
-        ReadMyFile.Close()
 
         Call Delay(2)
 
@@ -100,6 +106,11 @@ Public Class frmMain
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            lblST.Text = "Downloading Failed !"
+            lblST.ForeColor = Color.Red
+            Exit Sub
+        End If
 
         xV = GetSetting("WelteNix Bad Block", "HostsVer", "Version", "1")
 
@@ -107,7 +118,7 @@ Public Class frmMain
         V = LineInput(9)
         FileClose(9)
 
-        If V > xV Then
+        If Val(V) > Val(xV) Then
             If MsgBox("There Is A New Version Of Block Bad ! Do You Want To DownLoad It ? " + vbNewLine + " Your Version : " + xV + vbNewLine + " New Version : " + V, vbQuestion + vbYesNo, " New Version Of Block Bad ! ") = vbYes Then
 
                 FileOpen(11, WinDir + "\system32\drivers\etc\BB.Link.txt", OpenMode.Input, OpenAccess.Read)
@@ -133,7 +144,7 @@ Public Class frmMain
         lblLv.Text = "Local Hosts File Version : " + Lv
         lblOv.Text = "Online Hosts File Version : " + Ov
 
-        If Ov > Lv Then
+        If Val(Ov) > Val(Lv) Then
             lblLv.ForeColor = Color.Red
             lblOv.ForeColor = Color.Green
 
@@ -157,8 +168,9 @@ Public Class frmMain
     End Sub
 
     Private Sub cmdReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReport.Click
+        cmdReport.Enabled = False
         If My.Computer.Network.IsAvailable = True Then
-            Web.Navigate("http://reports.example/sendmail.php?mail=reports@reports.example&subject= Reported Site " & Date.Now & "&body=" & txtSite.Text & "  |  " & My.User.Name & "  |  " & My.Computer.Info.OSFullName)
+            Web.Navigate("http://reports.example/sendmail.php?mail=reports@reports.example&subject= Reported Site " & Date.Now & "&body=" & Uri.EscapeDataString(txtSite.Text) & "  |  " & My.User.Name & "  |  " & My.Computer.Info.OSFullName)
 
             lblST.Text = "Sending Report..."
             lblST.ForeColor = Color.Red
@@ -177,6 +189,7 @@ Public Class frmMain
             lblST.Text = "No Connection !"
             lblST.ForeColor = Color.Red
         End If
+        cmdReport.Enabled = True
 
     End Sub
 
@@ -189,15 +202,15 @@ Public Class frmMain
 
         Dim ReadMyFile As New StreamReader(WinDir + "\system32\drivers\etc\BB.UserSites.txt")
 
+        Xx = ""
         While ReadMyFile.Peek <> -1
             Xx = Xx & vbNewLine & "127.0.0.1" & "  " & ReadMyFile.ReadLine() & vbNewLine
         End While
+        ReadMyFile.Close()
 
         FileOpen(5, WinDir + "\system32\drivers\etc\hosts", OpenMode.Append)
         Print(5, Xx)
         FileClose(5)
-
-        ReadMyFile.Close()
 
         lblST.Text = "Site Blocked !"
         lblST.ForeColor = Color.Green

@@ -48,31 +48,45 @@ Public Class MainWindowTests
     <Fact>
     Public Sub BlockBadReplacesHostsWithTheServedListAndTheBlockedSites()
         File.WriteAllText(Path.Combine(etc, "BB.UserSites.txt"), "kept.example" & vbNewLine)
-        PressBlockBad("0", "5", "127.0.0.1  ads.example", "All Done...")
+        main.Show()
+        main.txtSite.Text = "blocked.example"
+        main.cmdBlockThis.PerformClick()
+        PressBlockBad("9", "10", "127.0.0.1  ads.example", "All Done...")
 
         Dim hosts() As String = File.ReadAllLines(Path.Combine(etc, "hosts"))
         Assert.Equal("127.0.0.1  ads.example", hosts(0))
-        Assert.Contains("127.0.0.1  kept.example", hosts)
+        Assert.Single(hosts, "127.0.0.1  kept.example")
+        Assert.Single(hosts, "127.0.0.1  blocked.example")
         Assert.All(hosts, Sub(line) Assert.True(line = "" OrElse line.StartsWith("127.0.0.1  "), line))
-        Assert.Equal("Local Hosts File Version : 5", main.lblLv.Text)
-        Assert.Equal("Online Hosts File Version : 5", main.lblOv.Text)
+        Assert.Equal("Local Hosts File Version : 10", main.lblLv.Text)
+        Assert.Equal("Online Hosts File Version : 10", main.lblOv.Text)
     End Sub
 
     <Fact>
-    Public Sub BlockBadLeavesHostsAloneWhenTheOnlineVersionIsNotNewer()
+    Public Sub BlockBadLeavesHostsAloneWhenTheOnlineVersionIsNotNewerOrNotDownloaded()
         Dim before As String = File.ReadAllText(Path.Combine(etc, "hosts"))
-        PressBlockBad("5", "5", "127.0.0.1  not-served.example", "You Don't Need To Update.!")
+        PressBlockBad("10", "9", "127.0.0.1  not-served.example", "You Don't Need To Update.!")
         Assert.Equal(before, File.ReadAllText(Path.Combine(etc, "hosts")))
         Assert.Equal("Ready...", main.lblST.Text)
+
+        ' The program version is not served, then the hosts list is not.
+        File.Delete(Path.Combine(served, "BB.V.txt"))
+        PressBlockBad("10", "11", Nothing, "Downloading Failed !")
+        Assert.Equal("Online Hosts File Version : 9", main.lblOv.Text)
+        File.WriteAllText(Path.Combine(served, "BB.V.txt"), "1")
+        PressBlockBad("10", "11", Nothing, "Downloading Failed !")
+        Assert.Equal("Local Hosts File Version : 10", main.lblLv.Text)
+        Assert.Equal("10", GetSetting("WelteNix Bad Block", "HostsVer", "Local"))
+        Assert.Equal(before, File.ReadAllText(Path.Combine(etc, "hosts")))
     End Sub
 
     <Fact>
     Public Sub ReportSendsTheSiteToTheReportsMailbox()
         main.Show()
-        main.txtSite.Text = "reported.example"
+        main.txtSite.Text = "reported.example/?a=1&b=2"
         main.cmdReport.PerformClick()
         Assert.Contains("Report Sent , Thank You !", statuses)
-        Assert.Matches("mail: reports@reports\.example\nsubject:  Reported Site .*\nbody: reported\.example  \|  ", Mailbox("body: reported.example"))
+        Assert.Matches("mail: reports@reports\.example\nsubject:  Reported Site .*\nbody: reported\.example/\?a=1&b=2  \|  ", Mailbox("body: reported.example"))
     End Sub
 
     <Fact>
@@ -88,12 +102,15 @@ Public Class MainWindowTests
     End Sub
 
     ' Saves the local hosts-file version, serves the online one and its list, then presses "Block Bad"
-    ' and waits for the status that ends the job.
+    ' twice, as a double click does, and waits for the status that ends the job. A list not served is
+    ' taken away.
     Private Sub PressBlockBad(ByVal local As String, ByVal online As String, ByVal hostsList As String, ByVal status As String)
         SaveSetting("WelteNix Bad Block", "HostsVer", "Local", local)
         File.WriteAllText(Path.Combine(served, "BB.Ov.txt"), online)
-        File.WriteAllText(Path.Combine(served, "BB.HostsFile.zip"), hostsList & vbNewLine)
+        If hostsList Is Nothing Then File.Delete(Path.Combine(served, "BB.HostsFile.zip")) Else File.WriteAllText(Path.Combine(served, "BB.HostsFile.zip"), hostsList & vbNewLine)
         main.Show()
+        statuses.Clear()
+        main.cmdBB.PerformClick()
         main.cmdBB.PerformClick()
         WaitUntil(Function() statuses.Contains(status))
     End Sub
