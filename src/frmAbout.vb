@@ -4,10 +4,8 @@ Public Class frmAbout
     ''' responsive. Other handlers can run during the wait.
     ''' </summary>
     Private Sub Delay(ByVal dblSecs As Double)
-        Const OneSec As Double = 1.0# / (60.0# * 60.0# * 24.0#)
         Dim dblWaitTil As Date
-        Now.AddSeconds(OneSec)
-        dblWaitTil = Now.AddSeconds(OneSec).AddSeconds(dblSecs)
+        dblWaitTil = Now.AddSeconds(dblSecs)
         Do Until Now > dblWaitTil
             Application.DoEvents()
         Loop
