@@ -2,8 +2,8 @@ Imports System.IO
 Public Class frmMain
     Dim WinDir As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\", "SystemRoot", "C:\")
     Dim Lv, Ov As String
-    Dim txtV, V, xV, L, X, Y, Z As String
-    Dim Xx As Object
+    Dim NewVersion, MyVersion, Link As String
+    Dim UserSiteLines As String
     Private Sub Delay(ByVal dblSecs As Double)
         Dim dblWaitTil As Date
         dblWaitTil = Now.AddSeconds(dblSecs)
@@ -53,14 +53,14 @@ Public Class frmMain
 
         Dim ReadMyFile As New StreamReader(WinDir + "\system32\drivers\etc\BB.UserSites.txt")
 
-        Xx = ""
+        UserSiteLines = ""
         While ReadMyFile.Peek <> -1
-            Xx = Xx & vbNewLine & "127.0.0.1" & "  " & ReadMyFile.ReadLine() & vbNewLine
+            UserSiteLines = UserSiteLines & vbNewLine & "127.0.0.1" & "  " & ReadMyFile.ReadLine() & vbNewLine
         End While
         ReadMyFile.Close()
 
         FileOpen(5, WinDir + "\system32\drivers\etc\hosts", OpenMode.Append)
-        Print(5, Xx)
+        Print(5, UserSiteLines)
         FileClose(5)
 
         Call Delay(2)
@@ -110,21 +110,21 @@ Public Class frmMain
             Exit Sub
         End If
 
-        xV = GetSetting("WelteNix Bad Block", "HostsVer", "Version", "1")
+        MyVersion = GetSetting("WelteNix Bad Block", "HostsVer", "Version", "1")
 
         FileOpen(9, WinDir + "\system32\drivers\etc\BB.V.txt", OpenMode.Input, OpenAccess.Read)
-        V = LineInput(9)
+        NewVersion = LineInput(9)
         FileClose(9)
 
-        If Val(V) > Val(xV) Then
-            If MsgBox("There Is A New Version Of Block Bad ! Do You Want To DownLoad It ? " + vbNewLine + " Your Version : " + xV + vbNewLine + " New Version : " + V, vbQuestion + vbYesNo, " New Version Of Block Bad ! ") = vbYes Then
+        If Val(NewVersion) > Val(MyVersion) Then
+            If MsgBox("There Is A New Version Of Block Bad ! Do You Want To DownLoad It ? " + vbNewLine + " Your Version : " + MyVersion + vbNewLine + " New Version : " + NewVersion, vbQuestion + vbYesNo, " New Version Of Block Bad ! ") = vbYes Then
 
                 FileOpen(11, WinDir + "\system32\drivers\etc\BB.Link.txt", OpenMode.Input, OpenAccess.Read)
-                L = LineInput(11)
+                Link = LineInput(11)
                 FileClose(11)
 
-                If L.StartsWith("http://", StringComparison.OrdinalIgnoreCase) OrElse L.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then
-                    Process.Start(L)
+                If Link.StartsWith("http://", StringComparison.OrdinalIgnoreCase) OrElse Link.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then
+                    Process.Start(Link)
                 End If
 
             End If
@@ -200,14 +200,14 @@ Public Class frmMain
 
         Dim ReadMyFile As New StreamReader(WinDir + "\system32\drivers\etc\BB.UserSites.txt")
 
-        Xx = ""
+        UserSiteLines = ""
         While ReadMyFile.Peek <> -1
-            Xx = Xx & vbNewLine & "127.0.0.1" & "  " & ReadMyFile.ReadLine() & vbNewLine
+            UserSiteLines = UserSiteLines & vbNewLine & "127.0.0.1" & "  " & ReadMyFile.ReadLine() & vbNewLine
         End While
         ReadMyFile.Close()
 
         FileOpen(5, WinDir + "\system32\drivers\etc\hosts", OpenMode.Append)
-        Print(5, Xx)
+        Print(5, UserSiteLines)
         FileClose(5)
 
         lblST.Text = "Site Blocked !"
