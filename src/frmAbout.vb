@@ -20,7 +20,7 @@ Public Class frmAbout
             ' The message text, the Windows user name and the full OS name all go in this one
             ' query string, separated by " | ".
             WebBrowser1.Navigate("http://sampletools.example/sendmail.php?mail=contact@sampletools.example&subject= Contact Message : " & DateTime.Now & "&body=" & Uri.EscapeDataString(txtMSG.Text) & "  |  " & My.User.Name & "  |  " & My.Computer.Info.OSFullName)
-            ' Navigate returns at once; the button text then changes on a timer.
+            ' Navigate returns at once; the button text then changes after each Delay.
             Delay(2)
             btnSendMail.Text = "Message Sent , Thank You !"
             Delay(3)
